@@ -816,4 +816,158 @@ namespace AxNUMLEDLib
                 ClickEvent(sender, e);
         }
     }
+
+	public delegate void _DNumLEDEvents_MouseUpEventHandler(object sender, _DNumLEDEvents_MouseUpEvent e);
+	public delegate void _DNumLEDEvents_MouseMoveEventHandler(object sender, _DNumLEDEvents_MouseMoveEvent e);
+	public delegate void _DNumLEDEvents_MouseDownEventHandler(object sender, _DNumLEDEvents_MouseDownEvent e);
+	public delegate void _DNumLEDEvents_KeyUpEventHandler(object sender, _DNumLEDEvents_KeyUpEvent e);
+	public delegate void _DNumLEDEvents_KeyPressEventHandler(object sender, _DNumLEDEvents_KeyPressEvent e);
+	public delegate void _DNumLEDEvents_KeyDownEventHandler(object sender, _DNumLEDEvents_KeyDownEvent e);
+
+	public class _DNumLEDEvents_MouseUpEvent
+	{
+		public short button;
+		public short shift;
+		public int x;
+		public int y;
+
+		public _DNumLEDEvents_MouseUpEvent(short button, short shift, int x, int y)
+		{
+			this.button = button;
+			this.shift = shift;
+			this.x = x;
+			this.y = y;
+		}
+	}
+
+	public class _DNumLEDEvents_MouseMoveEvent
+	{
+		public short button;
+		public short shift;
+		public int x;
+		public int y;
+
+		public _DNumLEDEvents_MouseMoveEvent(short button, short shift, int x, int y)
+		{
+			this.button = button;
+			this.shift = shift;
+			this.x = x;
+			this.y = y;
+		}
+	}
+
+	public class _DNumLEDEvents_MouseDownEvent
+	{
+		public short button;
+		public short shift;
+		public int x;
+		public int y;
+
+		public _DNumLEDEvents_MouseDownEvent(short button, short shift, int x, int y)
+		{
+			this.button = button;
+			this.shift = shift;
+			this.x = x;
+			this.y = y;
+		}
+	}
+
+	public class _DNumLEDEvents_KeyUpEvent
+	{
+		public short keyCode;
+		public short shift;
+
+		public _DNumLEDEvents_KeyUpEvent(short keyCode, short shift)
+		{
+			this.keyCode = keyCode;
+			this.shift = shift;
+		}
+	}
+
+	public class _DNumLEDEvents_KeyPressEvent
+	{
+		public short keyAscii;
+
+		public _DNumLEDEvents_KeyPressEvent(short keyAscii)
+		{
+			this.keyAscii = keyAscii;
+		}
+	}
+
+	public class _DNumLEDEvents_KeyDownEvent
+	{
+		public short keyCode;
+		public short shift;
+
+		public _DNumLEDEvents_KeyDownEvent(short keyCode, short shift)
+		{
+			this.keyCode = keyCode;
+			this.shift = shift;
+		}
+	}
+
+	/// <summary>
+	/// The control's event sink: each _DNumLEDEvents call raises the matching AxNumLED event, with
+	/// the AxNumLED as sender. A key code that a handler changes in the event object goes back to
+	/// the control through the by-ref argument.
+	/// </summary>
+	[ClassInterface(ClassInterfaceType.None)]
+	public class AxNumLEDEventMulticaster : NUMLEDLib._DNumLEDEvents
+	{
+		private AxNumLED parent;
+
+		public AxNumLEDEventMulticaster(AxNumLED parent)
+		{
+			this.parent = parent;
+		}
+
+		public virtual void Click()
+		{
+			parent.RaiseOnClickEvent(parent, EventArgs.Empty);
+		}
+
+		public virtual void DblClick()
+		{
+			parent.RaiseOnDblClick(parent, EventArgs.Empty);
+		}
+
+		public virtual void KeyDown(ref short KeyCode, short Shift)
+		{
+			_DNumLEDEvents_KeyDownEvent e = new _DNumLEDEvents_KeyDownEvent(KeyCode, Shift);
+			parent.RaiseOnKeyDownEvent(parent, e);
+			KeyCode = e.keyCode;
+		}
+
+		public virtual void KeyPress(ref short KeyAscii)
+		{
+			_DNumLEDEvents_KeyPressEvent e = new _DNumLEDEvents_KeyPressEvent(KeyAscii);
+			parent.RaiseOnKeyPressEvent(parent, e);
+			KeyAscii = e.keyAscii;
+		}
+
+		public virtual void KeyUp(ref short KeyCode, short Shift)
+		{
+			_DNumLEDEvents_KeyUpEvent e = new _DNumLEDEvents_KeyUpEvent(KeyCode, Shift);
+			parent.RaiseOnKeyUpEvent(parent, e);
+			KeyCode = e.keyCode;
+		}
+
+		public virtual void MouseDown(short Button, short Shift, int x, int y)
+		{
+			_DNumLEDEvents_MouseDownEvent e = new _DNumLEDEvents_MouseDownEvent(Button, Shift, x, y);
+			parent.RaiseOnMouseDownEvent(parent, e);
+		}
+
+		public virtual void MouseMove(short Button, short Shift, int x, int y)
+		{
+			_DNumLEDEvents_MouseMoveEvent e = new _DNumLEDEvents_MouseMoveEvent(Button, Shift, x, y);
+			parent.RaiseOnMouseMoveEvent(parent, e);
+		}
+
+		public virtual void MouseUp(short Button, short Shift, int x, int y)
+		{
+			_DNumLEDEvents_MouseUpEvent e = new _DNumLEDEvents_MouseUpEvent(Button, Shift, x, y);
+			parent.RaiseOnMouseUpEvent(parent, e);
+		}
+	}
 }

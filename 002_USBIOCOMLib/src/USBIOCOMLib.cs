@@ -2,6 +2,79 @@ using System.Runtime.InteropServices;
 
 namespace USBIOCOMLib
 {
+	[ComImport, Guid("639C6980-EB45-4ECF-AF8A-61880FB1B1E1"), CoClass(typeof(USBIOInterfaceClass))]
+	public interface USBIOInterface : _IUSBIOInterfaceEvents_Event
+	{
+		void EnumerateDevices(string GUIDDriverInterface, out int NumberOfDevices);
+
+		void OpenDevice(int DeviceNumber, out int Status);
+
+		void AddInterface(int InterfaceIndex, int AlternateSettingIndex, int MaximumTransferSize, out int Status);
+
+		void SetConfiguration(int ConfigurationIndex, out int Status);
+
+		void Bind(byte EndpointAddress, out int Status);
+
+		void ResetPipe(out int Status);
+
+		void StartReading(int SizeOfBuffer_IN, int NumberOfBuffers_IN, int MaxErrorCount_IN, out int Status);
+
+		void StartWriting(int SizeOfBuffer_IN, int NumberOfBuffers_IN, int MaxErrorCount_IN, int WriteStatus_IN, out int Status);
+
+		void ReadData(ref System.Array Buffer, out int ByteCount, out int Status);
+
+		void WriteData(ref System.Array Buffer, int UserId, out int Status);
+
+		void StopReading();
+
+		void StopWriting();
+
+		void CloseDevice();
+	}
+
+	[ComImport, Guid("26EAA9EB-E171-435E-A175-17722523FB79"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+	public interface _IUSBIOInterfaceEvents
+	{
+		void ReadComplete(object a);
+
+		void WriteComplete(object a);
+
+		void WriteStatusAvailable(object a);
+
+		void PnPAddNotification(object a);
+
+		void PnPRemoveNotification(object a);
+	}
+
+	[ComVisible(false)]
+	public delegate void _IUSBIOInterfaceEvents_ReadCompleteEventHandler(object a);
+
+	[ComVisible(false)]
+	public delegate void _IUSBIOInterfaceEvents_WriteCompleteEventHandler(object a);
+
+	[ComVisible(false)]
+	public delegate void _IUSBIOInterfaceEvents_WriteStatusAvailableEventHandler(object a);
+
+	[ComVisible(false)]
+	public delegate void _IUSBIOInterfaceEvents_PnPAddNotificationEventHandler(object a);
+
+	[ComVisible(false)]
+	public delegate void _IUSBIOInterfaceEvents_PnPRemoveNotificationEventHandler(object a);
+
+	[ComVisible(false)]
+	public interface _IUSBIOInterfaceEvents_Event
+	{
+		event _IUSBIOInterfaceEvents_ReadCompleteEventHandler ReadComplete;
+
+		event _IUSBIOInterfaceEvents_WriteCompleteEventHandler WriteComplete;
+
+		event _IUSBIOInterfaceEvents_WriteStatusAvailableEventHandler WriteStatusAvailable;
+
+		event _IUSBIOInterfaceEvents_PnPAddNotificationEventHandler PnPAddNotification;
+
+		event _IUSBIOInterfaceEvents_PnPRemoveNotificationEventHandler PnPRemoveNotification;
+	}
+
 	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ClassInterface(ClassInterfaceType.None)]
 	public sealed class _IUSBIOInterfaceEvents_SinkHelper : _IUSBIOInterfaceEvents

@@ -6,7 +6,7 @@ using System.Reflection;
 namespace NUMLEDLib
 {
     /// <summary>
-    /// DefaultMember points to _Value, which is a member this interface does not declare.
+    /// DefaultMember points to _Value, the DispId 0 property.
     /// </summary>
     [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), Guid("A68A1581-4572-11D0-B597-00A024A54A93"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), DefaultMember("_Value")]
     public interface _DNumLED
@@ -33,6 +33,143 @@ namespace NUMLEDLib
 
         [DispId(33), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void ShowPropertyPage();
+
+        [DispId(1)]
+        short Digits { get; set; }
+
+        [DispId(2)]
+        short Decimals { get; set; }
+
+        [DispId(-501)]
+        uint BackColor { get; set; }
+
+        [DispId(3)]
+        stdole.StdPicture BackPicture { get; set; }
+
+        [DispId(4)]
+        enumBevelStyle BevelInner { get; set; }
+
+        [DispId(5)]
+        enumBevelStyle BevelOuter { get; set; }
+
+        [DispId(6)]
+        uint OnColor { get; set; }
+
+        [DispId(7)]
+        uint OffColor { get; set; }
+
+        [DispId(8)]
+        double Value { get; set; }
+
+        [DispId(0)]
+        double _Value { get; set; }
+
+        [DispId(9)]
+        short BevelWidth { get; set; }
+
+        [DispId(10)]
+        short BorderWidth { get; set; }
+
+        [DispId(11)]
+        bool LeadingZeros { get; set; }
+
+        [DispId(12)]
+        short SpacingHorizontal { get; set; }
+
+        [DispId(13)]
+        short SpacingVertical { get; set; }
+
+        [DispId(14)]
+        bool FixedDecimal { get; set; }
+
+        [DispId(15)]
+        short ItalicsOffset { get; set; }
+
+        [DispId(16)]
+        short SegmentWidth { get; set; }
+
+        [DispId(17)]
+        short SegmentSeparation { get; set; }
+
+        [DispId(18)]
+        bool LeadingOneDigit { get; set; }
+
+        [DispId(19)]
+        enumDisplayMode DisplayMode { get; set; }
+
+        [DispId(20)]
+        short DecimalSize { get; set; }
+
+        [DispId(21)]
+        short DecimalPosition { get; set; }
+
+        [DispId(22)]
+        bool LeadingPlusMinus { get; set; }
+
+        [DispId(23)]
+        string AlphaNumeric { get; set; }
+
+        [DispId(24)]
+        bool Outline { get; set; }
+
+        [DispId(25)]
+        enumAlignStyle OutlineAlign { get; set; }
+
+        [DispId(26)]
+        uint OutlineColor { get; set; }
+
+        [DispId(27)]
+        string OutlineTitle { get; set; }
+
+        [DispId(28)]
+        short OutlineWidth { get; set; }
+
+        [DispId(29)]
+        bool SingleBuffer { get; set; }
+
+        [DispId(30)]
+        bool FocusOutline { get; set; }
+
+        [DispId(-515)]
+        int hWnd { get; set; }
+
+        [DispId(-514)]
+        bool Enabled { get; set; }
+
+        [DispId(31)]
+        string Configuration { get; set; }
+
+        [DispId(32)]
+        bool AutoRedraw { get; set; }
+    }
+
+    /// <summary>
+    /// The coclass interface: what NumLEDClass is used through, the control's properties and its
+    /// events.
+    /// </summary>
+    [ComImport, Guid("A68A1581-4572-11D0-B597-00A024A54A93"), CoClass(typeof(NumLEDClass))]
+    public interface NumLED : _DNumLED, _DNumLEDEvents_Event
+    {
+    }
+
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
+    public interface _DNumLEDEvents_Event
+    {
+        event _DNumLEDEvents_ClickEventHandler Click;
+
+        event _DNumLEDEvents_DblClickEventHandler DblClick;
+
+        event _DNumLEDEvents_KeyDownEventHandler KeyDown;
+
+        event _DNumLEDEvents_KeyPressEventHandler KeyPress;
+
+        event _DNumLEDEvents_KeyUpEventHandler KeyUp;
+
+        event _DNumLEDEvents_MouseDownEventHandler MouseDown;
+
+        event _DNumLEDEvents_MouseMoveEventHandler MouseMove;
+
+        event _DNumLEDEvents_MouseUpEventHandler MouseUp;
     }
 
     [ComVisible(false)]
@@ -251,5 +388,129 @@ namespace NUMLEDLib
 
         [DispId(33), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void ShowPropertyPage();
+
+        [DispId(1)]
+        public virtual extern short Digits { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(2)]
+        public virtual extern short Decimals { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(-501)]
+        public virtual extern uint BackColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(3)]
+        public virtual extern stdole.StdPicture BackPicture { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(4)]
+        public virtual extern enumBevelStyle BevelInner { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(5)]
+        public virtual extern enumBevelStyle BevelOuter { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(6)]
+        public virtual extern uint OnColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(7)]
+        public virtual extern uint OffColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(8)]
+        public virtual extern double Value { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(0)]
+        public virtual extern double _Value { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(9)]
+        public virtual extern short BevelWidth { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(10)]
+        public virtual extern short BorderWidth { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(11)]
+        public virtual extern bool LeadingZeros { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(12)]
+        public virtual extern short SpacingHorizontal { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(13)]
+        public virtual extern short SpacingVertical { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(14)]
+        public virtual extern bool FixedDecimal { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(15)]
+        public virtual extern short ItalicsOffset { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(16)]
+        public virtual extern short SegmentWidth { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(17)]
+        public virtual extern short SegmentSeparation { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(18)]
+        public virtual extern bool LeadingOneDigit { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(19)]
+        public virtual extern enumDisplayMode DisplayMode { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(20)]
+        public virtual extern short DecimalSize { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(21)]
+        public virtual extern short DecimalPosition { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(22)]
+        public virtual extern bool LeadingPlusMinus { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(23)]
+        public virtual extern string AlphaNumeric { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(24)]
+        public virtual extern bool Outline { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(25)]
+        public virtual extern enumAlignStyle OutlineAlign { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(26)]
+        public virtual extern uint OutlineColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(27)]
+        public virtual extern string OutlineTitle { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(28)]
+        public virtual extern short OutlineWidth { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(29)]
+        public virtual extern bool SingleBuffer { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(30)]
+        public virtual extern bool FocusOutline { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(-515)]
+        public virtual extern int hWnd { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(-514)]
+        public virtual extern bool Enabled { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(31)]
+        public virtual extern string Configuration { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        [DispId(32)]
+        public virtual extern bool AutoRedraw { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        public virtual extern event _DNumLEDEvents_ClickEventHandler Click;
+
+        public virtual extern event _DNumLEDEvents_DblClickEventHandler DblClick;
+
+        public virtual extern event _DNumLEDEvents_KeyDownEventHandler KeyDown;
+
+        public virtual extern event _DNumLEDEvents_KeyPressEventHandler KeyPress;
+
+        public virtual extern event _DNumLEDEvents_KeyUpEventHandler KeyUp;
+
+        public virtual extern event _DNumLEDEvents_MouseDownEventHandler MouseDown;
+
+        public virtual extern event _DNumLEDEvents_MouseMoveEventHandler MouseMove;
+
+        public virtual extern event _DNumLEDEvents_MouseUpEventHandler MouseUp;
     }
 }

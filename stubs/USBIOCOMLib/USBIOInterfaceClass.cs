@@ -198,16 +198,14 @@ namespace USBIOCOMLib
 
 		private int BoundStatus()
 		{
-			if (OpenStatus() != 0)
-				return OpenStatus();
-			return endpoint == null ? (int)_USBIOCOM_ERR_CODES.USBIO_ERR_NOT_BOUND : 0;
+			int status = OpenStatus();
+			return status == 0 && endpoint == null ? (int)_USBIOCOM_ERR_CODES.USBIO_ERR_NOT_BOUND : status;
 		}
 
 		private int StartedStatus(int size, _USBIOCOM_ERR_CODES notStarted)
 		{
-			if (BoundStatus() != 0)
-				return BoundStatus();
-			return size == 0 ? (int)notStarted : 0;
+			int status = BoundStatus();
+			return status == 0 && size == 0 ? (int)notStarted : status;
 		}
 
 		private long Unread()

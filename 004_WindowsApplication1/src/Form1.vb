@@ -92,5 +92,7 @@ Public Class Form1
         tampon_emission(1) = CByte(0)
         ' This is the same two-byte frame as in Envoi, and zero needs no bit reversal.
         Endpoint2.WriteData(tampon_emission, 0, Status)
+        Endpoint2.StopWriting()
+        Endpoint2.CloseDevice()
     End Sub
 End Class

@@ -59,7 +59,7 @@ namespace Project1
 			this.TB_Uref.Size = new System.Drawing.Size(49, 25);
 			this.TB_Uref.TabIndex = 2;
 			this.TB_Uref.Text = "2.048";
-			this.Timer1.Enabled = true;
+			this.Timer1.Enabled = false;
 			this.Timer1.Interval = 500;
 			this.Shape1.BackColor = System.Drawing.Color.Transparent;
 			this.Shape1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle;

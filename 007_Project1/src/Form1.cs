@@ -1,101 +1,307 @@
-using System.Drawing;
-using System.Diagnostics;
-using System.Windows.Forms;
+using System;
+using System.Runtime.CompilerServices;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using Microsoft.VisualBasic.Compatibility.VB6;
+using USBIOCOMLib;
 
 namespace Project1
 {
-	partial class Form1 : System.Windows.Forms.Form
+	
+	internal partial class Form1 : System.Windows.Forms.Form
 	{
+		private static Form1 m_vb6FormDefInstance;
+		private static bool m_InitializingDefInstance;
 		
-		
-		
-		#region "Code généré par le Concepteur Windows Form "
-		private System.ComponentModel.IContainer components;
-		public System.Windows.Forms.ToolTip ToolTip1;
-
-		bool fTerminateCalled;
-
-		//Cette méthode remplace la méthode Dispose de la classe de base pour nettoyer la liste des composants.
-		protected override void Dispose(bool Disposing)
+		public static Form1 DefInstance
 		{
-			if (Disposing)
+			get
 			{
-				if (!fTerminateCalled)
+				if (m_vb6FormDefInstance == null || m_vb6FormDefInstance.IsDisposed)
 				{
-					Form_Terminate_Renamed();
-					fTerminateCalled = true;
+					m_InitializingDefInstance = true;
+					m_vb6FormDefInstance = new Form1();
+					m_InitializingDefInstance = false;
 				}
-				if ((components != null))
+				return m_vb6FormDefInstance;
+			}
+			set
+			{
+				m_vb6FormDefInstance = value;
+			}
+		}
+		
+		[System.Runtime.CompilerServices.AccessedThroughPropertyAttribute("TB_Uref")]
+		private System.Windows.Forms.TextBox _TB_Uref;
+		
+		[System.Runtime.CompilerServices.AccessedThroughPropertyAttribute("Timer1")]
+		private System.Windows.Forms.Timer _Timer1;
+		public virtual System.Windows.Forms.TextBox TB_Uref
+		{
+			get
+			{
+				return _TB_Uref;
+			}
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			set
+			{
+				if (_TB_Uref != null)
 				{
-					components.Dispose();
+				}
+				_TB_Uref = value;
+				if (_TB_Uref != null)
+				{
 				}
 			}
-			base.Dispose(Disposing);
 		}
-		//REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
-		//Elle peut être modifiée en utilisant le Concepteur Windows Form.
-		//Ne la modifiez pas en utilisant l'éditeur de code.
-        [System.Diagnostics.DebuggerStepThrough()]private void  InitializeComponent()
+		
+		public virtual System.Windows.Forms.Timer Timer1
 		{
-			this.components = new System.ComponentModel.Container();
-			this.ToolTip1 = new System.Windows.Forms.ToolTip(components);
-			this.TB_Uref = new System.Windows.Forms.TextBox();
-			this.Timer1 = new System.Windows.Forms.Timer(components);
-			this.Shape1 = new System.Windows.Forms.Label();
-			this.Label2 = new System.Windows.Forms.Label();
-			this.Label1 = new System.Windows.Forms.Label();
-			this.SuspendLayout();
-			this.TB_Uref.AcceptsReturn = true;
-			this.TB_Uref.AutoSize = false;
-			this.TB_Uref.BackColor = System.Drawing.Color.FromArgb(255, 255, 192);
-			this.TB_Uref.BorderStyle = System.Windows.Forms.BorderStyle.None;
-			this.TB_Uref.Cursor = System.Windows.Forms.Cursors.IBeam;
-			this.TB_Uref.Font = new System.Drawing.Font("Arial", 11.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte) (0)));
-			this.TB_Uref.ForeColor = System.Drawing.Color.FromArgb(128, 128, 255);
-			this.TB_Uref.Location =  new System.Drawing.Point(128, 160);
-			this.TB_Uref.MaxLength = 0;
-			this.TB_Uref.Name = "TB_Uref";
-			this.TB_Uref.RightToLeft = System.Windows.Forms.RightToLeft.No;
-			this.TB_Uref.Size = new System.Drawing.Size(49, 25);
-			this.TB_Uref.TabIndex = 2;
-			this.TB_Uref.Text = "2.048";
-			this.Timer1.Enabled = false;
-			this.Timer1.Interval = 500;
-			this.Shape1.BackColor = System.Drawing.Color.Transparent;
-			this.Shape1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle;
-			this.Shape1.Location =  new System.Drawing.Point(48, 152);
-			this.Shape1.Name = "Shape1";
-			this.Shape1.Size = new System.Drawing.Size(137, 41);
-			this.Shape1.TabIndex = 3;
-			this.Label2.BackColor = System.Drawing.Color.FromArgb(255, 255, 192);
-			this.Label2.Cursor = System.Windows.Forms.Cursors.Default;
-			this.Label2.Font = new System.Drawing.Font("Arial", 11.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte) (0)));
-			this.Label2.ForeColor = System.Drawing.Color.FromArgb(128, 128, 255);
-			this.Label2.Location =  new System.Drawing.Point(56, 160);
-			this.Label2.Name = "Label2";
-			this.Label2.RightToLeft = System.Windows.Forms.RightToLeft.No;
-			this.Label2.Size = new System.Drawing.Size(65, 25);
-			this.Label2.TabIndex = 1;
-			this.Label2.Text = "Uref (V) =";
-			this.Label1.BackColor = System.Drawing.Color.FromArgb(255, 255, 192);
-			this.Label1.Cursor = System.Windows.Forms.Cursors.Default;
-			this.Label1.Font = new System.Drawing.Font("Arial", 72f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte) (0)));
-			this.Label1.ForeColor = System.Drawing.Color.FromArgb(128, 128, 255);
-			this.Label1.Location =  new System.Drawing.Point(40, 24);
-			this.Label1.Name = "Label1";
-			this.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No;
-			this.Label1.Size = new System.Drawing.Size(489, 97);
-			this.Label1.TabIndex = 0;
-			this.Label1.Text = "Label1";
-			this.AutoScaleBaseSize = new System.Drawing.Size(5, 13);
-			this.BackColor = System.Drawing.Color.FromArgb(255, 255, 192);
-			this.ClientSize = new System.Drawing.Size(448, 211);
-            this.Controls.AddRange(new System.Windows.Forms.Control[] { this.TB_Uref,  this.Shape1,  this.Label2,  this.Label1});
-			this.Location =  new System.Drawing.Point(11, 30);
-			this.Name = "Form1";
-			this.Text = "Conversion analogique numérique 12 bits";
-			this.ResumeLayout(false);
+			get
+			{
+				return _Timer1;
+			}
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			set
+			{
+				if (_Timer1 != null)
+					_Timer1.Tick -= Timer1_Tick;
+				_Timer1 = value;
+				if (_Timer1 != null)
+					_Timer1.Tick += Timer1_Tick;
+			}
 		}
-		#endregion "Code généré par le Concepteur Windows Form "
+		
+		[System.Runtime.CompilerServices.AccessedThroughPropertyAttribute("Label1")]
+		private System.Windows.Forms.Label _Label1;
+
+		[System.Runtime.CompilerServices.AccessedThroughPropertyAttribute("Label2")]
+		private System.Windows.Forms.Label _Label2;
+		public virtual System.Windows.Forms.Label Label1
+		{
+			get
+			{
+				return _Label1;
+			}
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			set
+			{
+				if (_Label1 != null)
+				{
+				}
+				_Label1 = value;
+				if (_Label1 != null)
+				{
+				}
+			}
+		}
+		public virtual System.Windows.Forms.Label Label2
+		{
+			get
+			{
+				return _Label2;
+			}
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			set
+			{
+				if (_Label2 != null)
+				{
+				}
+				_Label2 = value;
+				if (_Label2 != null)
+				{
+				}
+			}
+		}
+		[System.Runtime.CompilerServices.AccessedThroughPropertyAttribute("Endpoint1")]
+		private USBIOCOMLib.USBIOInterface _Endpoint1;
+		
+		[System.Runtime.CompilerServices.AccessedThroughPropertyAttribute("Shape1")]
+		private System.Windows.Forms.Label _Shape1;
+		
+		[System.Runtime.CompilerServices.AccessedThroughPropertyAttribute("Endpoint2")]
+		private USBIOCOMLib.USBIOInterface _Endpoint2;
+		
+		[STAThread]
+		public static void Main()
+		{
+			System.Windows.Forms.Application.Run(new Form1());
+		}
+		private USBIOCOMLib.USBIOInterface Endpoint1
+		{
+			get
+			{
+				return _Endpoint1;
+			}
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			set
+			{
+				if (_Endpoint1 != null)
+					_Endpoint1.ReadComplete -= Endpoint1_ReadComplete;
+				_Endpoint1 = value;
+				if (_Endpoint1 != null)
+					_Endpoint1.ReadComplete += Endpoint1_ReadComplete;
+			}
+		}
+		public virtual System.Windows.Forms.Label Shape1
+		{
+			get
+			{
+				return _Shape1;
+			}
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			set
+			{
+				if (_Shape1 != null)
+				{
+				}
+				_Shape1 = value;
+				if (_Shape1 != null)
+				{
+				}
+			}
+		}
+		private USBIOCOMLib.USBIOInterface Endpoint2
+		{
+			get
+			{
+				return _Endpoint2;
+			}
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			set
+			{
+				if (_Endpoint2 != null)
+				{
+				}
+				_Endpoint2 = value;
+				if (_Endpoint2 != null)
+				{
+				}
+			}
+		}
+		
+		public Form1() : base()
+		{
+			this.Load += new EventHandler(Form1_Load);
+			tampon_reception = new byte[2];
+			tampon_emission = new byte[1];
+			if (m_vb6FormDefInstance == null)
+			{
+				if (m_InitializingDefInstance)
+					m_vb6FormDefInstance = this;
+				else
+				{
+					try
+					{
+						//For the start-up form, the first instance created is the default instance.
+						if (ReferenceEquals(System.Reflection.Assembly.GetExecutingAssembly().EntryPoint.DeclaringType, this.GetType()))
+							m_vb6FormDefInstance = this;
+					}
+					catch (Exception exc)
+					{
+						ProjectData.SetProjectError(exc);
+						ProjectData.ClearProjectError();
+					}
+				}
+			}
+			//This call is required by the Windows Form Designer.
+			InitializeComponent();
+		}
+
+		private void Form1_Load(System.Object eventSender, System.EventArgs eventArgs)
+		{
+			
+			Endpoint1 = new USBIOCOMLib.USBIOInterfaceClass();
+			Endpoint2 = new USBIOCOMLib.USBIOInterfaceClass();
+			
+			int NbDevices;
+
+            
+			Endpoint1.EnumerateDevices("{B32355F1-DADC-4790-8B77-2AF7BDF32902}", out NbDevices);
+			if (NbDevices >= 1)
+			{
+				int s1;
+				int s2;
+				Endpoint1.OpenDevice(0, out s1);
+				Endpoint2.OpenDevice(0, out s2);
+				if (s1 == 0 & s2 == 0)
+				{
+					
+					//on active le premier périphérique trouvé sur l'adresse 0
+					//le pont de droite doit avoir une résistance (5K) et le pont du centre les 2 ponts soudés
+					Endpoint1.AddInterface(0, 0, 4096, out Status);
+					Endpoint1.SetConfiguration(0, out Status);
+
+					//configuration Device pour CP212x
+					
+					Endpoint1.Bind((byte) 0x81, out Status);
+					Endpoint1.ResetPipe(out Status);
+					Endpoint1.StartReading(2, 5, 5, out Status);
+
+
+					// ACTIVATION DE LA SORTIE
+					Endpoint2.Bind((byte) 0x2, out Status);
+					Endpoint2.StartWriting(1, 5, 5, 0, out Status);
+
+					
+					
+					Timer1.Enabled = true;
+				}
+				else
+				{
+					Interaction.MsgBox("Erreur de communication avec la carte", MsgBoxStyle.OkOnly, null);
+				}
+			}
+			else
+			{
+				Interaction.MsgBox("La carte n'est pas connectée ou le driver n'est pas installé", MsgBoxStyle.OkOnly, null);
+			}
+		}
+		byte[] tampon_reception;
+		byte[] tampon_emission;
+		int Status;
+		private void Endpoint1_ReadComplete(object Obj)
+		{
+			
+			//lecture des données dans le buffer
+			
+			int nbOctets = 2;
+			System.Array tampon = tampon_reception;
+			Endpoint1.ReadData(ref tampon, out nbOctets, out Status);
+			tampon_reception = (byte[]) tampon;
+			
+
+			//si la lecture est terminée donc affichage du résultat à l'écran sinon erreur
+			
+			if (Status == 0)
+			{
+				Label1.Text = Support.Format((tampon_reception[1] * 256 + tampon_reception[0]) * Conversion.Val(TB_Uref.Text) / 4096, "0.000 V", FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1);
+				
+			}
+			else
+			{
+				Interaction.MsgBox("Erreur de communication Read Complete", MsgBoxStyle.OkOnly, null);
+			}
+		}
+
+		private void Form_Terminate_Renamed()
+		{
+			Endpoint1.StopReading();
+
+			Endpoint2.StopWriting();
+			Endpoint1.CloseDevice();
+			Endpoint2.CloseDevice();
+		}
+
+		private void Timer1_Tick(System.Object eventSender, System.EventArgs eventArgs)
+		{
+
+			tampon_emission[0] = 77;
+
+			System.Array tampon = tampon_emission;
+			Endpoint2.WriteData(ref tampon, 0, out Status);
+			tampon_emission = (byte[]) tampon;
+
+		}
 	}
 }

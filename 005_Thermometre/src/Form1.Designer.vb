@@ -24,10 +24,10 @@ Partial Class Form1
 	'Form remplace la méthode Dispose pour nettoyer la liste des composants.
     Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
 		If Disposing Then
-			Static vbPorts_vb_Disposed As Boolean
-			If Not vbPorts_vb_Disposed Then
+			Static fTerminateCalled As Boolean
+			If Not fTerminateCalled Then
                 Form_Terminate_Renamed()
-                vbPorts_vb_Disposed = True
+                fTerminateCalled = True
 			End If
 			If Not components Is Nothing Then
 				components.Dispose()

@@ -14,15 +14,15 @@ Public Class Form1
         'Instanciation de l'interface API "USB-IO 2.0" 
         Endpoint2 = New USBIOInterface
 
-        Dim Ret1 As Integer
-        Endpoint2.EnumerateDevices("{630C7BB3-601C-4bf6-8AAE-34E295139D6E}", Ret1)
+        Dim NbCartes As Integer
+        Endpoint2.EnumerateDevices("{630C7BB3-601C-4bf6-8AAE-34E295139D6E}", NbCartes)
         ' S'il y a au moins 1 carte USB-IO de connectée
-        If Ret1 >= 1 Then
+        If NbCartes >= 1 Then
             'Ouverture du premier périphérique USB-IO trouvé
-            Dim DeviceID As Integer
-            Endpoint2.OpenDevice(0, DeviceID)
+            Dim DeviceStatus As Integer
+            Endpoint2.OpenDevice(0, DeviceStatus)
 
-            If EnableEP = 0 And DeviceID = 0 Then
+            If EnableEP = 0 And DeviceStatus = 0 Then
 
                 'Déclaration de l'interface Alt0 du périphérique ici USB-IO 2.0, 0 correspond aux 4096 octets alloués
                 Endpoint2.AddInterface(0, 0, 4096, Status)

@@ -99,7 +99,7 @@ namespace AxNUMLEDLib
 				if ( ocx == null ) throw new InvalidActiveXStateException("BackPicture", ActiveXInvokeKind.PropertyGet);
 				// The picture comes back as a COM picture and is converted to an Image; the setter
 				// does the reverse conversion.
-				return (System.Drawing.Image)GetPictureFromIPicture(ocx.BackPicture);
+				return GetPictureFromIPicture(ocx.BackPicture);
 			}
 			set
 			{

@@ -88,8 +88,8 @@ Public Class Form1
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Remise à 0 de la carte
 
-        tampon_emission(0) = CByte(0)
-        tampon_emission(1) = CByte(0)
+        tampon_emission(0) = 0
+        tampon_emission(1) = 0
         ' This is the same two-byte frame as in Envoi, and zero needs no bit reversal.
         Endpoint2.WriteData(tampon_emission, 0, Status)
         Endpoint2.StopWriting()

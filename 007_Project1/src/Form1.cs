@@ -234,13 +234,13 @@ namespace Project1
 
 					//configuration Device pour CP212x
 					
-					Endpoint1.Bind((byte) 0x81, out Status);
+					Endpoint1.Bind(0x81, out Status);
 					Endpoint1.ResetPipe(out Status);
 					Endpoint1.StartReading(2, 5, 5, out Status);
 
 
 					// ACTIVATION DE LA SORTIE
-					Endpoint2.Bind((byte) 0x2, out Status);
+					Endpoint2.Bind(0x2, out Status);
 					Endpoint2.StartWriting(1, 5, 5, 0, out Status);
 
 					

@@ -724,7 +724,7 @@ namespace AxNUMLEDLib
 				// events below ever raised.
 				cookie = new ConnectionPointCookie(ocx, eventMulticaster, typeof(NUMLEDLib._DNumLEDEvents));
 			}
-			catch(Exception e)
+			catch(Exception)
 			{
 			}
 		}
@@ -738,7 +738,7 @@ namespace AxNUMLEDLib
 			{
 				cookie.Disconnect();
 			}
-			catch(Exception e)
+			catch(Exception)
 			{
 			}
 		}
@@ -754,7 +754,7 @@ namespace AxNUMLEDLib
                 // later calls fail with InvalidActiveXStateException instead of here.
                 ocx = (NUMLEDLib._DNumLED)GetOcx();
 			}
-			catch(Exception e)
+			catch(Exception)
 			{
 			}
 		}

@@ -19,10 +19,10 @@ namespace NUMLEDLib
         void AboutBox();
 
         /// <summary>
-        /// TypeLibFunc flag 0x40 hides this member from type browsers, but it can still be called
+        /// The FHidden flag hides this member from type browsers, but it can still be called
         /// through DispId 200.
         /// </summary>
-        [TypeLibFunc((short)0x40), DispId(200), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)][return: MarshalAs(UnmanagedType.IUnknown)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden), DispId(200), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)][return: MarshalAs(UnmanagedType.IUnknown)]
         object GetClass();
 
         [DispId(34), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -377,7 +377,7 @@ namespace NUMLEDLib
         [DispId(-552), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void AboutBox();
 
-        [DispId(200), TypeLibFunc((short)0x40), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)][return: MarshalAs(UnmanagedType.IUnknown)]
+        [DispId(200), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)][return: MarshalAs(UnmanagedType.IUnknown)]
         public virtual extern object GetClass();
 
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(34)]

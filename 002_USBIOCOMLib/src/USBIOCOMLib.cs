@@ -100,7 +100,6 @@ namespace USBIOCOMLib
 			if (this.m_ReadCompleteDelegate != null)
 			{
 				this.m_ReadCompleteDelegate(a);
-				return;
 			}
 		}
 
@@ -109,7 +108,6 @@ namespace USBIOCOMLib
 			if (this.m_WriteCompleteDelegate != null)
 			{
 				this.m_WriteCompleteDelegate(a);
-				return;
 			}
 		}
 
@@ -118,7 +116,6 @@ namespace USBIOCOMLib
 			if (this.m_WriteStatusAvailableDelegate != null)
 			{
 				this.m_WriteStatusAvailableDelegate(a);
-				return;
 			}
 		}
 
@@ -127,7 +124,6 @@ namespace USBIOCOMLib
 			if (this.m_PnPAddNotificationDelegate != null)
 			{
 				this.m_PnPAddNotificationDelegate(a);
-				return;
 			}
 		}
 
@@ -136,7 +132,6 @@ namespace USBIOCOMLib
 			if (this.m_PnPRemoveNotificationDelegate != null)
 			{
 				this.m_PnPRemoveNotificationDelegate(a);
-				return;
 			}
 		}
 

@@ -112,7 +112,7 @@ Friend Class Form1
         If Status = 0 Then
             ' Halving means a raw byte of 45 displays as 22.5 °C, and bytes 0 to 255 cover 0 to
             ' 127.5; the decimal separator follows the current culture.
-            LB_AFF.Text = VB6.Format(((tampon_reception(0) / 2)), " ##.0 °C")
+            LB_AFF.Text = VB6.Format(tampon_reception(0) / 2, " ##.0 °C")
         Else
             ' Every failed read shows its own modal message box.
             MsgBox("Erreur de communication Read Complete")

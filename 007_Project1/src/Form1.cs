@@ -265,7 +265,7 @@ namespace Project1
 			
 			//lecture des données dans le buffer
 			
-			int nbOctets = 2;
+			int nbOctets;
 			System.Array tampon = tampon_reception;
 			Endpoint1.ReadData(ref tampon, out nbOctets, out Status);
 			tampon_reception = (byte[]) tampon;
